@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class passwords_shared_manualotpdetails_aspx
         Inherits Global.passwords_shared_manualotpdetails
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Public Sub New()
             MyBase.New()
