@@ -55,13 +55,17 @@ Public Class DialogTests
         Return Regex.Match(list, "<option selected=""selected"" value=""([^""]*)""").Groups(1).Value
     End Function
 
+    Private Shared Sub AssertForm(page As String, issuer As String, secret As String, period As String, digits As String, algorithm As String)
+        Assert.Equal(issuer, TextBoxValue(page, "Issuer"))
+        Assert.Equal(secret, TextBoxValue(page, "Secret"))
+        Assert.Equal(period, TextBoxValue(page, "Period"))
+        Assert.Equal(digits, ChosenOption(page, "DigitsComboBox"))
+        Assert.Equal(algorithm, ChosenOption(page, "AlgorithmComboBox"))
+    End Sub
+
     Private Shared Sub AssertDefaultForm(page As String)
         Assert.Contains("id=""Issuer""", page)
-        Assert.Equal("", TextBoxValue(page, "Issuer"))
-        Assert.Equal("", TextBoxValue(page, "Secret"))
-        Assert.Equal("30", TextBoxValue(page, "Period"))
-        Assert.Equal("6", ChosenOption(page, "DigitsComboBox"))
-        Assert.Equal("SHA1", ChosenOption(page, "AlgorithmComboBox"))
+        AssertForm(page, "", "", "30", "6", "SHA1")
         Assert.Contains("<option value=""8"">", page)
         Assert.Contains("<option value=""SHA256"">", page)
         Assert.Contains("<option value=""SHA512"">", page)
@@ -87,12 +91,7 @@ Public Class DialogTests
         Assert.Contains("Close_Window();", saved)
         Assert.DoesNotContain("alert(", saved)
 
-        Dim edit As String = browser.Open("?Edit=True")
-        Assert.Equal("Acme Bank", TextBoxValue(edit, "Issuer"))
-        Assert.Equal("JBSWY3DPEHPK3PXP", TextBoxValue(edit, "Secret"))
-        Assert.Equal("60", TextBoxValue(edit, "Period"))
-        Assert.Equal("8", ChosenOption(edit, "DigitsComboBox"))
-        Assert.Equal("SHA256", ChosenOption(edit, "AlgorithmComboBox"))
+        AssertForm(browser.Open("?Edit=True"), "Acme Bank", "JBSWY3DPEHPK3PXP", "60", "8", "SHA256")
     End Sub
 
     <Fact>
@@ -101,11 +100,7 @@ Public Class DialogTests
         browser.Open()
         Assert.Contains("Close_Window();", browser.Save("Example", "jbswy3dpehpk3pxp", "30", "6", "SHA1"))
 
-        Dim edit As String = browser.Open("?Edit=True")
-        Assert.Equal("Example", TextBoxValue(edit, "Issuer"))
-        Assert.Equal("jbswy3dpehpk3pxp", TextBoxValue(edit, "Secret"))
-        Assert.Equal("6", ChosenOption(edit, "DigitsComboBox"))
-        Assert.Equal("SHA1", ChosenOption(edit, "AlgorithmComboBox"))
+        AssertForm(browser.Open("?Edit=True"), "Example", "jbswy3dpehpk3pxp", "30", "6", "SHA1")
     End Sub
 
     <Theory>
