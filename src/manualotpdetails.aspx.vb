@@ -79,9 +79,9 @@ Partial Class passwords_shared_manualotpdetails
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
 
         Dim otpuriformat As String = "otpauth://totp/"
-        otpuriformat += Issuer.Text
+        otpuriformat += Uri.EscapeDataString(Issuer.Text)
         otpuriformat += "?secret=" & Secret.Text
-        otpuriformat += "&issuer=" & Issuer.Text
+        otpuriformat += "&issuer=" & Uri.EscapeDataString(Issuer.Text)
         otpuriformat += "&period=" & Period.Text
 
         ' Digits and algorithm are left out when they are 6 and SHA1; PopulateOTPSettings puts

@@ -92,6 +92,10 @@ Public Class DialogTests
         Assert.DoesNotContain("alert(", saved)
 
         AssertForm(browser.Open("?Edit=True"), "Acme Bank", "JBSWY3DPEHPK3PXP", "60", "8", "SHA256")
+
+        ' An issuer with characters that a link's query string uses comes back whole.
+        browser.Save("A&B Co?x=1", "JBSWY3DPEHPK3PXP", "60", "8", "SHA256")
+        AssertForm(browser.Open("?Edit=True"), "A&amp;B Co?x=1", "JBSWY3DPEHPK3PXP", "60", "8", "SHA256")
     End Sub
 
     <Fact>
