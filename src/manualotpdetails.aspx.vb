@@ -31,8 +31,6 @@ Partial Class passwords_shared_manualotpdetails
     End Sub
 
     Sub PopulateOTPSettings(QROutput As String)
-        Dim otpuriformat As String = ""
-
         ' Group 3 is the query string after "?"; groups 1 and 2 are not read.
         Dim uriPattern As String = "otpauth://([^/]+)/([^?]+)\?(.*)"
         Dim match As Match = Regex.Match(QROutput, uriPattern, RegexOptions.IgnoreCase)
