@@ -99,11 +99,11 @@ Partial Class passwords_shared_manualotpdetails
         Dim SecretIsValidBase32 As Integer = FromBase32String(Secret.Text)
 
         If SecretIsValidBase32 = 0 Then
-            Dim scriptKey As String = "alert('Secret does not appear to be a valid Base32 String');"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseMyWindow2", scriptKey.ToString, True)
+            Dim script As String = "alert('Secret does not appear to be a valid Base32 String');"
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseMyWindow2", script, True)
         Else
-            Dim scriptKey As String = "Close_Window();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseMyWindow", scriptKey.ToString, True)
+            Dim script As String = "Close_Window();"
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "CloseMyWindow", script, True)
         End If
     End Sub
 
