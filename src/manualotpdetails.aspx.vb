@@ -127,33 +127,33 @@ Partial Class passwords_shared_manualotpdetails
                 returnValue = 0
             End If
 
-            Dim charBuffer As Integer = 0
-            Dim byteBuffer As Integer = 0
+            Dim charIx As Integer = 0
+            Dim bitsTakenFromChar As Integer = 0
             Dim byteIx As Integer = 0
-            Dim bitBuffer As Integer = 0
+            Dim bitsInByte As Integer = 0
             While byteIx < bytes.Length
                 ' An unknown char gives -1, so CByte on the shifted value throws and the Catch
                 ' returns 0.
-                Dim charIx As Integer = base32Chars.IndexOf(s(charBuffer))
-                If (charIx < 0) Then
+                Dim charValue As Integer = base32Chars.IndexOf(s(charIx))
+                If (charValue < 0) Then
                     returnValue = 0
                 End If
 
                 ' Take as many bits as both the current char still holds and the current byte
                 ' still has room for.
-                Dim bitCount As Integer = Math.Min(BitsPerBase32Char - byteBuffer, (BitsPerByte - bitBuffer))
+                Dim bitCount As Integer = Math.Min(BitsPerBase32Char - bitsTakenFromChar, (BitsPerByte - bitsInByte))
                 bytes(byteIx) <<= bitCount
-                bytes(byteIx) = bytes(byteIx) Or (CByte(charIx >> (BitsPerBase32Char - (byteBuffer + bitCount))))
-                bitBuffer += bitCount
-                If (bitBuffer >= BitsPerByte) Then
+                bytes(byteIx) = bytes(byteIx) Or (CByte(charValue >> (BitsPerBase32Char - (bitsTakenFromChar + bitCount))))
+                bitsInByte += bitCount
+                If (bitsInByte >= BitsPerByte) Then
                     byteIx += 1
-                    bitBuffer = 0
+                    bitsInByte = 0
                 End If
-                byteBuffer += bitCount
+                bitsTakenFromChar += bitCount
 
-                If (byteBuffer >= BitsPerBase32Char) Then
-                    charBuffer += 1
-                    byteBuffer = 0
+                If (bitsTakenFromChar >= BitsPerBase32Char) Then
+                    charIx += 1
+                    bitsTakenFromChar = 0
                 End If
             End While
         Catch ex As Exception
